@@ -189,9 +189,9 @@ Public Class PolarTrans
 					m_PolarTransParam.Radius = m_SrcImage.Window.Height
 					NumericUpDownRadius.Value = CDec(m_SrcImage.Window.Height)
 				Else
-					m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Width / 2)
+					m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Height / 2)
 					TextBoxOriginInX.Text = (m_SrcImage.Window.X).ToString("0.0")
-					TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+					TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 				End If
 			Case 2 'Left
 				If ComboBoxInvert.SelectedIndex = 0 Then
@@ -219,14 +219,14 @@ Public Class PolarTrans
 					m_PolarTransParam.Radius = m_SrcImage.Window.Width
 					NumericUpDownRadius.Value = CDec(m_SrcImage.Window.Width)
 				Else
-					m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Width / 2)
+					m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Height / 2)
 					TextBoxOriginInX.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
-					TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+					TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 				End If
 		End Select
 		' Rectangle to circle keeps the full window size. Circle to rectangle halves it: for
 		' 640x480 that is Width 320, Height 240, OriginOut (320, 240) and Radius 320. OriginIn is
-		' then (320, 0) for Upper, (0, 320) for Lower, (0, 0) for Left and (320, 320) for Right.
+		' then (320, 0) for Upper, (0, 240) for Lower, (0, 0) for Left and (320, 240) for Right.
 		If ComboBoxInvert.SelectedIndex = 0 Then
 			m_PolarTransParam.Width = m_SrcImage.Window.Width
 			NumericUpDownWidth.Value = CDec(m_SrcImage.Window.Width)
@@ -403,17 +403,17 @@ Public Class PolarTrans
 						TextBoxOriginInX.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
 						TextBoxOriginInY.Text = (m_SrcImage.Window.Y).ToString("0.0")
 					Case 1 'Lower
-						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Width / 2)
+						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Height / 2)
 						TextBoxOriginInX.Text = (m_SrcImage.Window.X).ToString("0.0")
-						TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+						TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 					Case 2 'Left
 						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Y)
 						TextBoxOriginInX.Text = (m_SrcImage.Window.X).ToString("0.0")
 						TextBoxOriginInY.Text = (m_SrcImage.Window.Y).ToString("0.0")
 					Case 3 'Right
-						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Width / 2)
+						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Height / 2)
 						TextBoxOriginInX.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
-						TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+						TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 				End Select
 				m_PolarTransParam.Width = m_SrcImage.Window.Width / 2
 				NumericUpDownWidth.Value = CDec(m_SrcImage.Window.Width / 2)
@@ -503,9 +503,9 @@ Public Class PolarTrans
 						m_PolarTransParam.Radius = m_SrcImage.Window.Height
 						NumericUpDownRadius.Value = CDec(m_SrcImage.Window.Height)
 					Else
-						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Width / 2)
+						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.X, m_SrcImage.Window.Height / 2)
 						TextBoxOriginInX.Text = (m_SrcImage.Window.X).ToString("0.0")
-						TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+						TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 					End If
 				Case 2
 					m_PolarTrans.Param.CoordinateMode = FVIL.PolarTrans.CoordinateMode.Left
@@ -535,9 +535,9 @@ Public Class PolarTrans
 						m_PolarTransParam.Radius = m_SrcImage.Window.Width
 						NumericUpDownRadius.Value = CDec(m_SrcImage.Window.Width)
 					Else
-						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Width / 2)
+						m_PolarTransParam.OriginIn = New FVIL.Data.CFviPoint(m_SrcImage.Window.Width / 2, m_SrcImage.Window.Height / 2)
 						TextBoxOriginInX.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
-						TextBoxOriginInY.Text = (m_SrcImage.Window.Width / 2).ToString("0.0")
+						TextBoxOriginInY.Text = (m_SrcImage.Window.Height / 2).ToString("0.0")
 					End If
 			End Select
 			If ComboBoxInvert.SelectedIndex = 0 Then

@@ -82,6 +82,15 @@ Public Class PolarTransTests
 		Dim result = m_Form.CFviImageView1.Image
 		Assert.Equal(New Rectangle(0, 0, 8, 8), result.Window)
 		Assert.Equal({200, 150, 50, 100}, {PixelOf(result, 3, 6), PixelOf(result, 3, 4), PixelOf(result, 3, 2), PixelOf(result, 3, 0)})
+
+		' A portrait source: the bottom corners of Lower and Right sit at half the height, so the
+		' whole 4 x 8 rectangle is kept.
+		For Each mode In {1, 3}
+			m_Form.ComboBoxCoordinateMode.SelectedIndex = mode
+			FillSource(8, 16, Function(x, y) 100)
+			Click(m_Form.ButtonExecute)
+			Assert.Equal(New Rectangle(0, 0, 4, 8), m_Form.CFviImageView1.Image.Window)
+		Next
 	End Sub
 
 	<Fact>
