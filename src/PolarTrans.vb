@@ -12,8 +12,8 @@ Public Class PolarTrans
 
 	Private m_PolarTrans As New FVIL.PolarTrans.CFviPolarTrans
 	''' <summary>
-	''' Form1_Load replaces this with the object returned by m_PolarTrans.Param. Only handlers that
-	''' fire during Load, before that assignment, write into the object created here.
+	''' PolarTrans_Load replaces this with the object returned by m_PolarTrans.Param. Only handlers
+	''' that fire during Load, before that assignment, write into the object created here.
 	''' </summary>
 	Private m_PolarTransParam As New FVIL.PolarTrans.CFviPolarTransParam
 	Private m_SrcImage As New FVIL.Data.CFviImage
@@ -39,7 +39,7 @@ Public Class PolarTrans
 	''' handler, and setting a text box or spinner raises its change handler. Most defaults below
 	''' are therefore applied twice: once directly and once through the handler.
 	''' </summary>
-	Private Sub Form1_Load(ByVal sender As Object, _
+	Private Sub PolarTrans_Load(ByVal sender As Object, _
 	ByVal e As System.EventArgs) Handles MyBase.Load
 
 		' The FVIL objects in the fields were already constructed by the form's constructor. This
