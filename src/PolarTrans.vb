@@ -1,6 +1,5 @@
 Option Explicit On
 Option Strict On
-Imports FVIL_BASIC = FVIL
 
 ''' <summary>
 ''' Form that edits one polar-transform setup: m_PolarTrans with its parameters, the source image
