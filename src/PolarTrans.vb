@@ -275,11 +275,11 @@ Public Class PolarTrans
 			CFviImageView1.Image = m_DstImage
 			RadioButtonDisplayDst.Checked = True
 			CFviImageView1.Refresh()
-		Catch Errfvil As FVIL.CFviException
-			MessageBox.Show(String.Format("ErrorCode={0}", Errfvil.ErrorCode), _
+		Catch errFvil As FVIL.CFviException
+			MessageBox.Show(String.Format("ErrorCode={0}", errFvil.ErrorCode), _
 				"Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-		Catch Errapp As Exception
-			MessageBox.Show(Errapp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		Catch errApp As Exception
+			MessageBox.Show(errApp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 
 	End Sub
