@@ -141,7 +141,7 @@ Public Class PolarTrans
 		' A failed load is reported but does not leave the method. The parameter reset below still
 		' runs against m_SrcImage.
 		Try
-			' イメージファイルぉ読み込む
+			' イメージファイルを読み込む
 			FVIL.File.Function.LoadImageFile(OpenFileDialog1.FileName, m_SrcImage, FVIL.PixelMode.Pixel8Bit)
 
 		Catch errFvil
