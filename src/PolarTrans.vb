@@ -726,19 +726,13 @@ Public Class PolarTrans
 	''' Magnification steps by 0.5 in each direction.
 	''' </summary>
 	Private Sub ButtonPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPlus.Click
-		Dim mag As Double = 0
-
-		mag = CFviImageView1.Display.Magnification
-		mag += 0.5
-		CFviImageView1.Display.Magnification = mag
+		CFviImageView1.Display.Magnification += 0.5
 
 		CFviImageView1.Refresh()
 	End Sub
 
 	Private Sub ButtonMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMinus.Click
-		Dim mag As Double = 0
-
-		mag = CFviImageView1.Display.Magnification
+		Dim mag As Double = CFviImageView1.Display.Magnification
 
 		mag -= 0.5
 		' A result at or below zero becomes 0.1, so one click from 0.5 gives 0.1. Pressing +
@@ -752,11 +746,7 @@ Public Class PolarTrans
 	End Sub
 
 	Private Sub CheckBoxAscope_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxAscope.CheckedChanged
-		If CheckBoxAscope.Checked Then
-			CFviImageView1.Display.OverlayAscope.Active = True
-		Else
-			CFviImageView1.Display.OverlayAscope.Active = False
-		End If
+		CFviImageView1.Display.OverlayAscope.Active = CheckBoxAscope.Checked
 		CFviImageView1.Refresh()
 	End Sub
 
